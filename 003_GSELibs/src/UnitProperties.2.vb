@@ -23,29 +23,11 @@ Partial Public Class UnitProperties : Inherits UserControl
     Private _Orginal_Grade_Index As Integer = 0
     Private _Grade_Changed As Boolean = False
 
-    Public ReadOnly Property UnitIdentity As String
-        Get
-            Return _UnitIdentity
-        End Get
-    End Property
-
-    Public ReadOnly Property TabName As String
-        Get
-            Return _TabName
-        End Get
-    End Property
-
-    Public ReadOnly Property IsPlayer As Boolean
-        Get
-            Return _IsPlayer
-        End Get
-    End Property
-
-    Public ReadOnly Property Changed As Boolean
-        Get
-            Return _Changed
-        End Get
-    End Property
+    ''' <summary>
+    ''' Raised after applying all changes renamed the unit; NameChangeInfo maps its id to the new
+    ''' name, which TabName now holds too.
+    ''' </summary>
+    Public Delegate Sub OnNameChangesEventHandler(ByVal sender As UnitProperties, ByVal NameChangeInfo As Dictionary(Of String, String))
 
     Public Sub New(ByVal UnitID As String, ByVal UnitName As String, ByRef MainInfo As SysInfo, Optional ByVal Player As Boolean = False)
         InitializeComponent()
@@ -369,6 +351,251 @@ Partial Public Class UnitProperties : Inherits UserControl
         PlayerInfo.ReplaceAddLucks.Clear()
         ActiveAddLuckModify(ExistAddLuckList)
         GC.Collect()
+    End Sub
+
+    Private Sub UnitProperties_Load(sender As Object, e As EventArgs) Handles Me.Load
+        For Each tb As TextBox In GetAll(Me, GetType(TextBox))
+            AddHandler tb.KeyPress, AddressOf RestrictDigital
+            AddHandler tb.TextChanged, AddressOf SetChanged
+        Next
+        For Each cb As ComboBox In GetAll(Me, GetType(ComboBox))
+            AddHandler cb.SelectedIndexChanged, AddressOf SetCBChanged
+        Next
+        cbLevels.Items.AddRange(_GBInfo.GradeNames.ToArray)
+        q_f.Items.AddRange(_GBInfo.IDinTrailList.Values.ToArray)
+        q_g.Items.AddRange(_GBInfo.IDoutTrailList.Values.ToArray)
+        q_h.Items.AddRange(_GBInfo.IDoutTrailList.Values.ToArray)
+        For Each cb In {q_qv_1, q_qv_2, q_qv_3}
+            cb.Items.AddRange(_GBInfo.HobbyNames.ToArray)
+        Next
+        cbLucks.Items.AddRange(_GBInfo.GlobalLuckNameIndex.ToArray)
+        Dim AddLuckNames = _GBInfo.IDAddLuckList.Select(Function(AddLuck) $"{AddLuck.Key} - {AddLuck.Value}").ToArray
+        For Each cb In gbAddLuck.Controls.OfType(Of ComboBox).Concat({cbExtendedAddLuck})
+            cb.Items.AddRange(AddLuckNames)
+        Next
+        For i As Integer = 0 To 5
+            Dim lb As ListBox = tcItemCata.TabPages(i).Controls(0)
+            lb.DrawMode = DrawMode.OwnerDrawFixed
+            lb.Items.AddRange(_GBInfo.IDAllItemInfo(i).Values.ToArray)
+            cbSearchItem.Items.AddRange(_GBInfo.IDAllItemInfo(i).Values.ToArray)
+            AddHandler lb.DrawItem, AddressOf LB_DrawItem
+            AddHandler lb.SelectedIndexChanged, AddressOf LB_SelectIndexChanged
+        Next
+        AddHandler btnDumpInventory.Click, AddressOf btnDump_Click
+        AddHandler btnDumpStorage.Click, AddressOf btnDump_Click
+        AddHandler btnAddToInventory.Click, AddressOf btnAddItem_Click
+        AddHandler btnAddToStorage.Click, AddressOf btnAddItem_Click
+        tvRelationship.ContextMenuStrip = cmsEditRelationShip
+        ' The storage and the world settings belong to the player alone.
+        btnDumpInventory.Visible = True
+        btnDumpStorage.Visible = IsPlayer
+        For Each ctrl As Control In {gbExtendedAddLucks, gbStorage, btnAddToStorage, btnRemoveFromStorage, tbPlayerView, cbDifficulty, tbresurgeCount}
+            ctrl.Enabled = IsPlayer
+        Next
+        cbEnableExtendedAddLucks_CheckedChanged(cbEnableExtendedAddLucks, EventArgs.Empty)
+        _InitState = True
+    End Sub
+
+    Private Sub LoadWorldData(ByRef J As List(Of JObject))
+        tbPlayerView.Text = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataWorld")), "", "playerView")
+        cbDifficulty.SelectedIndex = CInt(getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataWorld")), "", "gameLevel")) - 1
+        tbresurgeCount.Text = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataWorld")), "", "resurgeCount")
+    End Sub
+
+    Private Sub LoadUnitTrails(ByRef J As List(Of JObject))
+        q_f.SelectedIndex = _GBInfo.IDinTrailList.Keys.ToList.IndexOf(CInt(getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", "f")))
+        q_g.SelectedIndex = _GBInfo.IDoutTrailList.Keys.ToList.IndexOf(CInt(getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", "g")))
+        q_h.SelectedIndex = _GBInfo.IDoutTrailList.Keys.ToList.IndexOf(CInt(getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", "h")))
+    End Sub
+
+    Private Sub LoadUnitGender(ByRef J As List(Of JObject))
+        cbGender.SelectedIndex = CInt(getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", "r")) - 1
+    End Sub
+
+    Private Sub LoadUnitHobby(ByRef J As List(Of JObject))
+        Dim Hobby = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q.qv")
+        For i As Integer = 1 To 3
+            CType(gbSetting.Controls($"q_qv_{i}"), ComboBox).SelectedIndex = CInt(Hobby(i - 1)) - 201
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The slot of each realm reached (upGrade key slot + 2) is enabled and shows its add-luck; the
+    ''' slots of the realms not reached stay disabled and empty.
+    ''' </summary>
+    Private Sub ActiveAddLuckModify(ByVal AddLucks As List(Of String))
+        For i As Integer = 0 To 8
+            Dim cb = CType(gbAddLuck.Controls($"cbAddLuck_{i}"), ComboBox)
+            cb.Enabled = i < AddLucks.Count
+            cb.Text = If(cb.Enabled, AddLucks(i), "")
+        Next
+    End Sub
+
+    Private Sub MarkChanged()
+        If _IsOnInit Then Return
+        _Changed = True
+        btnApplyAllModify.ForeColor = Color.Red
+    End Sub
+
+    Private Sub cbTeleport_CheckedChanged(sender As Object, e As EventArgs) Handles cbTeleport.CheckedChanged
+        root_t.Enabled = cbTeleport.Checked
+        root_y.Enabled = cbTeleport.Checked
+    End Sub
+
+    Private Sub cbEnableExtendedAddLucks_CheckedChanged(sender As Object, e As EventArgs) Handles cbEnableExtendedAddLucks.CheckedChanged
+        For Each ctrl As Control In {lbExtendedAddLucks, cbExtendedAddLuck, btnAddExtendedAddLuck, btnRemoveSelExtendedAddLuck}
+            ctrl.Enabled = cbEnableExtendedAddLucks.Checked
+        Next
+        MarkChanged()
+    End Sub
+
+    Private Sub btnAddLuck_Click(sender As Object, e As EventArgs) Handles btnAddLuck.Click, btnAddExtendedAddLuck.Click
+        Dim cb = If(sender Is btnAddLuck, cbLucks, cbExtendedAddLuck)
+        Dim lb = If(sender Is btnAddLuck, lbLucks, lbExtendedAddLucks)
+        If cb.Text.Trim = "" Then Return
+        If lb.Items.Count >= LuckLimit Then
+            MsgBox($"最多只能有{LuckLimit}个", MsgBoxStyle.Exclamation)
+            Return
+        End If
+        lb.Items.Add(cb.Text.Trim)
+        MarkChanged()
+    End Sub
+
+    Private Sub btnReplaceLuck_Click(sender As Object, e As EventArgs) Handles btnReplaceLuck.Click
+        If lbLucks.SelectedIndex < 0 OrElse cbLucks.Text.Trim = "" Then Return
+        lbLucks.Items(lbLucks.SelectedIndex) = cbLucks.Text.Trim
+        MarkChanged()
+    End Sub
+
+    Private Sub btnRemoveSel_Click(sender As Object, e As EventArgs) Handles btnRemoveSel.Click, btnRemoveSelExtendedAddLuck.Click
+        Dim lb = If(sender Is btnRemoveSel, lbLucks, lbExtendedAddLucks)
+        If lb.SelectedIndex < 0 Then Return
+        lb.Items.RemoveAt(lb.SelectedIndex)
+        MarkChanged()
+    End Sub
+
+    Private Sub LV_DrawDefault(sender As Object, e As Object) Handles lvInventoryItems.DrawColumnHeader, lvInventoryItems.DrawItem, lvInventoryItems.DrawSubItem, lvStorageItems.DrawColumnHeader, lvStorageItems.DrawItem, lvStorageItems.DrawSubItem
+        e.DrawDefault = True
+    End Sub
+
+    Private Sub cbSearchItem_TextChanged(sender As Object, e As EventArgs) Handles cbSearchItem.TextChanged
+        For i As Integer = 0 To 5
+            Dim ItemIndex As Integer = _GBInfo.IDAllItemInfo(i).Values.ToList.IndexOf(cbSearchItem.Text)
+            If ItemIndex >= 0 Then
+                tcItemCata.SelectedIndex = i
+                CType(tcItemCata.TabPages(i).Controls(0), ListBox).SelectedIndex = ItemIndex
+                Return
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Adds the entry to storage (0) or inventory (1), as btnAddItem_Click counts them.</summary>
+    Private Sub AddItem(ByVal OptListInfo As Integer, ByVal w As List(Of Integer), ByVal q As String)
+        Dim Items = If(OptListInfo = 0, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        Items.Add(New ItemInfo With {.q = q, .w = w})
+        If OptListInfo = 1 AndAlso _Currencies.Contains(w(1)) Then _CurrencyCount += 1
+        MarkChanged()
+    End Sub
+
+    Private Sub btnRemoveItem_Click(sender As Object, e As EventArgs) Handles btnRemoveFromInventory.Click, btnRemoveFromStorage.Click
+        Dim lv = If(sender Is btnRemoveFromStorage, lvStorageItems, lvInventoryItems)
+        Dim Items = If(sender Is btnRemoveFromStorage, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        For Each ItemIndex As Integer In lv.SelectedIndices.Cast(Of Integer).OrderByDescending(Function(i) i).ToList
+            If lv Is lvInventoryItems AndAlso _Currencies.Contains(Items(ItemIndex).w(1)) Then _CurrencyCount -= 1
+            Items.RemoveAt(ItemIndex)
+            lv.Items.RemoveAt(ItemIndex)
+        Next
+        UpdateInvSizeNotice()
+        MarkChanged()
+    End Sub
+
+    ''' <summary>A double-click on an item's amount opens the amount box over it.</summary>
+    Private Sub lvItems_MouseDoubleClick(sender As ListView, e As MouseEventArgs) Handles lvInventoryItems.MouseDoubleClick, lvStorageItems.MouseDoubleClick
+        _Lv_HitInfo = sender.HitTest(e.Location)
+        If _Lv_HitInfo.Item Is Nothing OrElse _Lv_HitInfo.SubItem IsNot _Lv_HitInfo.Item.SubItems(1) Then Return
+        Dim Items = If(sender Is lvStorageItems, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        _Lv_ModiIndex = _Lv_HitInfo.Item.Index
+        ' A skill book's numbers after w(0) are its record, not an amount.
+        If Items(_Lv_ModiIndex).w(0) <> 1 Then Return
+        Dim tb = If(sender Is lvStorageItems, tbEditStorageAmount, tbEditInventoryAmount)
+        Dim Cell = _Lv_HitInfo.SubItem.Bounds
+        tb.SetBounds(sender.Left + Cell.X, sender.Top + Cell.Y, Cell.Width, Cell.Height)
+        tb.Text = _Lv_HitInfo.SubItem.Text
+        tb.Visible = True
+        tb.BringToFront()
+        tb.Focus()
+    End Sub
+
+    Private Sub tbEditAmount_KeyDown(sender As Object, e As KeyEventArgs) Handles tbEditInventoryAmount.KeyDown, tbEditStorageAmount.KeyDown
+        If e.KeyCode = Keys.Enter Then tbEditAmount_ModifyEnd(sender, e)
+    End Sub
+
+    ''' <summary>Writes a positive amount typed in an amount box into its row and entry, and closes the box.</summary>
+    Private Sub tbEditAmount_ModifyEnd(ByVal sender As TextBox, ByVal e As EventArgs) Handles tbEditInventoryAmount.Leave, tbEditStorageAmount.Leave
+        If sender Is tbAddItemAmount OrElse Not sender.Visible Then Return
+        sender.Visible = False
+        If Not IsNumeric(sender.Text) OrElse CInt(sender.Text) <= 0 Then Return
+        Dim lv = If(sender Is tbEditStorageAmount, lvStorageItems, lvInventoryItems)
+        Dim Items = If(sender Is tbEditStorageAmount, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        Items(_Lv_ModiIndex).w(2) = CInt(sender.Text)
+        lv.Items(_Lv_ModiIndex).SubItems(1).Text = CStr(Items(_Lv_ModiIndex).w(2))
+        MarkChanged()
+    End Sub
+
+    Private Sub tvRelationship_NodeMouseClick(sender As Object, e As TreeNodeMouseClickEventArgs) Handles tvRelationship.NodeMouseClick
+        tvRelationship.SelectedNode = e.Node
+    End Sub
+
+    ''' <summary>
+    ''' A relation kind chosen is where the menu adds; a unit chosen is what the menu removes, the
+    ''' value box changes and the replace button replaces.
+    ''' </summary>
+    Private Sub tvRelationship_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles tvRelationship.AfterSelect
+        _Effect_Relationship_RootNode = If(e.Node.Parent, e.Node)
+        _Editing_Relationship_Node = If(e.Node.Parent Is Nothing, Nothing, e.Node)
+        ' Showing the unit is no edit: the boxes are filled as on loading, and the button keeps its colour.
+        Dim ApplyColor = btnApplyAllModify.ForeColor
+        _IsOnInit = True
+        tbRelationUUID.Text = _Editing_Relationship_Node?.Name
+        tbRelationName.Text = _Editing_Relationship_Node?.Text
+        tbRelationValue.Text = If(_Editing_Relationship_Node Is Nothing, "", CStr(_RelationShip.GetValue(_Effect_Relationship_RootNode.Name, _Editing_Relationship_Node.Name)))
+        _IsOnInit = False
+        btnApplyAllModify.ForeColor = ApplyColor
+    End Sub
+
+    Private Sub tbRelationValue_TextChanged(sender As Object, e As EventArgs) Handles tbRelationValue.TextChanged
+        If _IsOnInit OrElse _Editing_Relationship_Node Is Nothing OrElse Not IsNumeric(tbRelationValue.Text) Then Return
+        _RelationShip.SetValue(_Effect_Relationship_RootNode.Name, _Editing_Relationship_Node.Name, CInt(tbRelationValue.Text))
+    End Sub
+
+    Private Sub tsmiAddRelation_Click(sender As Object, e As EventArgs) Handles tsmiAddRelation.Click
+        If _Effect_Relationship_RootNode Is Nothing Then Return
+        Dim UnitID As String = InputBox("目标单位UUID:", tsmiAddRelation.Text).Trim
+        If UnitID = "" Then Return
+        _RelationShip.AddRelation(_Effect_Relationship_RootNode.Name, UnitID)
+        RedrawRelationShip(_Effect_Relationship_RootNode.Name, UnitID)
+    End Sub
+
+    Private Sub tsmiRemoveRelation_Click(sender As Object, e As EventArgs) Handles tsmiRemoveRelation.Click
+        If _Editing_Relationship_Node Is Nothing Then Return
+        _RelationShip.RemoveRelation(_Effect_Relationship_RootNode.Name, _Editing_Relationship_Node.Name)
+        RedrawRelationShip(_Effect_Relationship_RootNode.Name, Nothing)
+    End Sub
+
+    Private Sub btnReplaceUnit_Click(sender As Object, e As EventArgs) Handles btnReplaceUnit.Click
+        If _Editing_Relationship_Node Is Nothing Then Return
+        Dim UnitID As String = InputBox("替换为单位UUID:", btnReplaceUnit.Text, _Editing_Relationship_Node.Name).Trim
+        If UnitID = "" OrElse UnitID = _Editing_Relationship_Node.Name Then Return
+        _RelationShip.ReplaceUnit(_Effect_Relationship_RootNode.Name, _Editing_Relationship_Node.Name, UnitID)
+        RedrawRelationShip(_Effect_Relationship_RootNode.Name, UnitID)
+    End Sub
+
+    ''' <summary>Redraws the tree and chooses the unit (or, without one, the kind) that was edited.</summary>
+    Private Sub RedrawRelationShip(ByVal Kind As String, ByVal UnitID As String)
+        InitRelationShipInfoTreeview()
+        Dim KindNode = tvRelationship.Nodes(Kind)
+        tvRelationship.SelectedNode = If(If(UnitID Is Nothing, Nothing, KindNode.Nodes(UnitID)), KindNode)
+        MarkChanged()
     End Sub
 
 End Class

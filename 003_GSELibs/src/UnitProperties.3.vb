@@ -222,7 +222,7 @@ Partial Public Class UnitProperties
         For i As Integer = 0 To n
             For j As Integer = i + 1 To l1.Count - 1
 
-                If order.IndexOf(i).CompareTo(order.IndexOf(j)) > 0 Then
+                If order.IndexOf(l1(i)).CompareTo(order.IndexOf(l1(j))) > 0 Then
                     Dim tmp As Integer = l1(i)
                     l1(i) = l1(j)
                     l1(j) = tmp
@@ -290,6 +290,8 @@ Partial Public Class UnitProperties
         Dim sx As String = $"{CType(root_t.Text.Trim, Integer)},{CType(root_y.Text.Trim, Integer)}"
         Dim sy As String = $"{CType(tbCurrX.Text.Trim, Integer)},{CType(tbCurrY.Text.Trim, Integer)}"
 
+        ' The unit leaves its old grid before it joins the new one, so a move onto the grid it is on keeps it there.
+        CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sy}", String)), JObject).Remove(_UnitIdentity)
         If CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit"), JObject).ContainsKey($"{sx}") Then
             If Not CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sx}", String)), JObject).ContainsKey($"{_UnitIdentity}") Then
                 CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sx}", String)), JObject).Add(_UnitIdentity, "")
@@ -298,8 +300,6 @@ Partial Public Class UnitProperties
             CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit"), JObject).Add(sx, JObject.Parse("{""" & _UnitIdentity & """:""""}"))
         End If
 
-
-        CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sx}", String)), JObject).Remove(_UnitIdentity)
 
         Return DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}", {"t", "y"},
                                                       {CType(root_t.Text.Trim, Integer), CType(root_y.Text.Trim, Integer)})
@@ -433,6 +433,7 @@ Partial Public Class UnitProperties
                     lvm.SubItems.Add(CType(ItemAmount, String))
                     lv.Items.Add(lvm)
                     lv.Items.Item(lv.Items.Count - 1).Selected = True
+                    UpdateInvSizeNotice()
                 End If
 
             End If
@@ -471,5 +472,60 @@ Partial Public Class UnitProperties
         End Select
 
     End Function
+
+    Private Function ChangeUnitName(ByRef J As List(Of JObject)) As Boolean
+        If tbFirstName.Text = tbFirstNameOld.Text AndAlso tbLastName.Text = tbLastNameOld.Text Then Return True
+        Dim NewName As String = tbFirstName.Text & tbLastName.Text
+        Dim Result As Boolean = DataOperator.replaceArray(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", "q", New JArray(tbFirstName.Text, tbLastName.Text))
+        ' The player's name is also kept in CacheData.
+        If IsPlayer Then Result = Result And DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("CacheData")), "", "name", NewName)
+        NameChangeInfo(_UnitIdentity) = NewName
+        Return Result
+    End Function
+
+    Private Function ChangeUnitGrade(ByRef J As List(Of JObject)) As Boolean
+        If Not _Grade_Changed Then Return True
+        Return DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", "d", cbLevels.SelectedIndex + 1)
+    End Function
+
+    ''' <summary>
+    ''' The base values and the two reputation values: a box named "q_b" writes key b under q.
+    ''' </summary>
+    Private Function ChangeUnitProperties(ByRef J As List(Of JObject)) As Boolean
+        Dim Result As Boolean = True
+        For Each ctl As TextBox In gbBase.Controls.OfType(Of TextBox).Concat({q_o, q_p})
+            If ctl.Name.Contains("_") Then
+                Result = Result And DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", ctl.Name.Split("_"c)(1), CType(ctl.Text.Trim, Integer))
+            End If
+        Next
+        Return Result
+    End Function
+
+    Private Function ChangeRelationShip(ByRef J As List(Of JObject)) As Boolean
+        Return DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}", "x", JObject.FromObject(_RelationShip))
+    End Function
+
+    Private Sub btnApplyAllModify_Click(sender As Object, e As EventArgs) Handles btnApplyAllModify.Click
+        ' The writers work on a copy of the save, which replaces it only when every one of them
+        ' succeeded: a refusal leaves the save as it was.
+        Dim Work As List(Of JObject) = JInfo.Select(Function(Data) CType(Data.DeepClone, JObject)).ToList
+        NameChangeInfo.Clear()
+        Dim Result As Boolean = Not IsPlayer OrElse (ChangeWorldData(Work) AndAlso ChangeAddLucks(Work))
+        Result = Result AndAlso ChangeUnitName(Work) AndAlso ChangeUnitGrade(Work) AndAlso ChangeUnitProperties(Work) AndAlso ChangeLucks(Work) AndAlso
+            ChangeUnitTrails(Work) AndAlso ChangeUnitGender(Work) AndAlso ChangeUnitHobby(Work) AndAlso ChangeUnitAppearance(Work) AndAlso
+            ChangeItemInfos(Work) AndAlso ChangeRelationShip(Work) AndAlso (Not cbTeleport.Checked OrElse ChangeUnitPosition(Work))
+        If Not Result Then Return
+        For i As Integer = 0 To JInfo.Count - 1
+            JInfo(i) = Work(i)
+        Next
+        If NameChangeInfo.ContainsKey(_UnitIdentity) Then
+            _TabName = NameChangeInfo(_UnitIdentity)
+            RaiseEvent OnNameChanges(Me, NameChangeInfo)
+        End If
+        _Grade_Changed = False
+        ReNewAll()
+        _Changed = False
+        btnApplyAllModify.ForeColor = Color.Black
+    End Sub
 
 End Class

@@ -262,7 +262,7 @@ Partial Class UnitProperties
         Me.tsmiSep1 = New System.Windows.Forms.ToolStripSeparator()
         Me.tsmiRemoveRelation = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnApplyAllModify = New System.Windows.Forms.Button()
-        Me.cbSearchItem = New FelliLossComboBox()
+        Me.cbSearchItem = New ElriVelComboBox()
         Me.tcMain.SuspendLayout()
         Me.tpProperties.SuspendLayout()
         Me.gbExtra.SuspendLayout()

@@ -7,22 +7,16 @@ Partial Public Class UnitProperties
 
 #Region "Properties"
     ''' <summary>
-    ''' Auto-implemented properties with no initializers, so each starts at its type's default
-    ''' until a caller assigns it: Nothing for the two strings and the dictionary, False for
-    ''' both flags.
+    ''' Read-only auto-implemented properties: the constructor sets the first three through their
+    ''' backing fields (_UnitIdentity, _TabName, _IsPlayer), and the editor sets _Changed.
     ''' </summary>
-    Public Property UnitIdentity As String
-    Public Property TabName As String
-    Public Property IsPlayer As Boolean
+    Public ReadOnly Property UnitIdentity As String
+    Public ReadOnly Property TabName As String
+    Public ReadOnly Property IsPlayer As Boolean
     ''' <summary>
-    ''' No dictionary exists here until one is assigned, so adding to or reading from this
-    ''' property beforehand raises NullReferenceException.
+    ''' Starts False; an edit sets it and applying all changes clears it.
     ''' </summary>
-    Public Property NameChangeInfo As Dictionary(Of String, String)
-    ''' <summary>
-    ''' Starts False and stays False until something assigns it.
-    ''' </summary>
-    Public Property Changed As Boolean
+    Public ReadOnly Property Changed As Boolean
 
 #End Region
 

@@ -191,7 +191,7 @@ Public Class SkillInfo
     Private Sub SkillInfo_Load(sender As Object, e As EventArgs) Handles Me.Load
         Me._IsInit = True
         Me._IsLoading = False
-        InitList()
+        ' The lists are filled by SetSkill; filling them again here would drop the record it showed.
 
 
         '以下为更新ver 1.0.2

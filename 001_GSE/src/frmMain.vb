@@ -3,7 +3,7 @@ Imports GSE.Libs.Common
 Imports Newtonsoft.Json.Linq
 
 ''' <summary>
-''' The main window: opens a save folder (from the toolbar or the first command-line argument),
+''' The main window: opens a save folder (from the toolbar, or the one the program's start gives it),
 ''' shows the player's unit editor and any other unit's in tabs of their own, and saves.
 ''' </summary>
 Public Class frmMain
@@ -11,9 +11,11 @@ Public Class frmMain
     Private SaveData As List(Of JObject)
     Private GBInfo As SysInfo
     Private UnitIDs As New List(Of String)
+    ''' <summary>A save folder to open once the window is shown.</summary>
+    Friend StartFolder As String
 
     Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
-        If My.Application.CommandLineArgs.Count > 0 Then OpenSave(My.Application.CommandLineArgs(0))
+        If StartFolder IsNot Nothing Then OpenSave(StartFolder)
     End Sub
 
     Private Sub tsbOpen_Click(sender As Object, e As EventArgs) Handles tsbOpen.Click

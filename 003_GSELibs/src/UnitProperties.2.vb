@@ -432,7 +432,7 @@ Partial Public Class UnitProperties : Inherits UserControl
     End Sub
 
     Private Sub MarkChanged()
-        If _IsOnInit Then Return
+        If _IsOnInit OrElse Not _InitState Then Return
         _Changed = True
         btnApplyAllModify.ForeColor = Color.Red
     End Sub
@@ -555,11 +555,12 @@ Partial Public Class UnitProperties : Inherits UserControl
         _Editing_Relationship_Node = If(e.Node.Parent Is Nothing, Nothing, e.Node)
         ' Showing the unit is no edit: the boxes are filled as on loading, and the button keeps its colour.
         Dim ApplyColor = btnApplyAllModify.ForeColor
+        Dim WasOnInit = _IsOnInit
         _IsOnInit = True
         tbRelationUUID.Text = _Editing_Relationship_Node?.Name
         tbRelationName.Text = _Editing_Relationship_Node?.Text
         tbRelationValue.Text = If(_Editing_Relationship_Node Is Nothing, "", CStr(_RelationShip.GetValue(_Effect_Relationship_RootNode.Name, _Editing_Relationship_Node.Name)))
-        _IsOnInit = False
+        _IsOnInit = WasOnInit
         btnApplyAllModify.ForeColor = ApplyColor
     End Sub
 

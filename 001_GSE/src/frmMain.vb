@@ -24,7 +24,7 @@ Public Class frmMain
         End Using
     End Sub
 
-    Friend Sub OpenSave(ByVal Folder As String)
+    Private Sub OpenSave(ByVal Folder As String)
         SaveData = GameSaveOperator.ReadSave(Folder)
         SaveFolder = Folder
         GBInfo = New SysInfo(SaveData)

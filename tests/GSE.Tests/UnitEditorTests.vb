@@ -61,6 +61,10 @@ Public Class UnitEditorTests
         Assert.Empty(Ed.lvStorageItems.Items)
         Assert.False(Ed.gbStorage.Enabled Or Ed.btnAddToStorage.Enabled Or Ed.gbExtendedAddLucks.Enabled)
         Assert.DoesNotContain("别自恋了", Ed.tvRelationship.Nodes(11).Text)
+        Ed.tbFirstName.Text = "李"
+        Ed.btnApplyAllModify.PerformClick()
+        Assert.Equal({"李", "大锤"}, Unit(SaveData(), "u003")("q")("q").Values(Of String))
+        Assert.Equal({"陈长生", "李大锤"}, {CStr(DataFile("CacheData")("name")), Main.tcUnits.SelectedTab.Text})
         Main.Close()
     End Sub
 

@@ -101,6 +101,11 @@ Public Class UnitEditorTests
         Assert.Equal({"百毒不侵", "剑心通明"}, Texts(Ed.lbLucks.Items))
         Ed.btnApplyAllModify.PerformClick()
         Assert.Equal({106, 105}, Player()("q")("qb").Select(Function(Luck) CInt(Luck("q"))))
+        For i As Integer = 3 To 10
+            Ed.btnAddLuck.PerformClick()
+        Next
+        Assert.Equal({"最多只能有10个"}, AnswerDialogs(Sub() Ed.btnAddLuck.PerformClick()))
+        Assert.Equal(10, Ed.lbLucks.Items.Count)
         Main.Close()
     End Sub
 

@@ -10,7 +10,6 @@ Public Class frmMain
     Private SaveFolder As String
     Private SaveData As List(Of JObject)
     Private GBInfo As SysInfo
-    Private UnitIDs As New List(Of String)
     ''' <summary>A save folder to open once the window is shown.</summary>
     Friend StartFolder As String
 
@@ -29,7 +28,6 @@ Public Class frmMain
         SaveFolder = Folder
         GBInfo = New SysInfo(SaveData)
         tcUnits.TabPages.Clear()
-        UnitIDs = GBInfo.IDUnitNameList.Keys.ToList
         tscbUnits.Items.Clear()
         tscbUnits.Items.AddRange(GBInfo.IDUnitNameList.Values.ToArray)
         Text = $"GSE - {Folder}"
@@ -38,7 +36,7 @@ Public Class frmMain
     End Sub
 
     Private Sub tsbOpenUnit_Click(sender As Object, e As EventArgs) Handles tsbOpenUnit.Click
-        If tscbUnits.SelectedIndex >= 0 Then OpenUnit(UnitIDs(tscbUnits.SelectedIndex), tscbUnits.Text, False)
+        If tscbUnits.SelectedIndex >= 0 Then OpenUnit(GBInfo.IDUnitNameList.Keys(tscbUnits.SelectedIndex), tscbUnits.Text, False)
     End Sub
 
     ''' <summary>Opens the unit's editor in a tab of its own, or shows the tab it already has.</summary>

@@ -497,9 +497,14 @@ Partial Public Class UnitProperties : Inherits UserControl
         MarkChanged()
     End Sub
 
+    ''' <summary>The entries that a list view shows, row for row.</summary>
+    Private Function ItemsOf(ByVal lv As ListView) As List(Of ItemInfo)
+        Return If(lv Is lvStorageItems, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+    End Function
+
     Private Sub btnRemoveItem_Click(sender As Object, e As EventArgs) Handles btnRemoveFromInventory.Click, btnRemoveFromStorage.Click
         Dim lv = If(sender Is btnRemoveFromStorage, lvStorageItems, lvInventoryItems)
-        Dim Items = If(sender Is btnRemoveFromStorage, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        Dim Items = ItemsOf(lv)
         For Each ItemIndex As Integer In lv.SelectedIndices.Cast(Of Integer).OrderByDescending(Function(i) i).ToList
             If lv Is lvInventoryItems AndAlso _Currencies.Contains(Items(ItemIndex).w(1)) Then _CurrencyCount -= 1
             Items.RemoveAt(ItemIndex)
@@ -513,7 +518,7 @@ Partial Public Class UnitProperties : Inherits UserControl
     Private Sub lvItems_MouseDoubleClick(sender As ListView, e As MouseEventArgs) Handles lvInventoryItems.MouseDoubleClick, lvStorageItems.MouseDoubleClick
         _Lv_HitInfo = sender.HitTest(e.Location)
         If _Lv_HitInfo.Item Is Nothing OrElse _Lv_HitInfo.SubItem IsNot _Lv_HitInfo.Item.SubItems(1) Then Return
-        Dim Items = If(sender Is lvStorageItems, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        Dim Items = ItemsOf(sender)
         _Lv_ModiIndex = _Lv_HitInfo.Item.Index
         ' A skill book's numbers after w(0) are its record, not an amount.
         If Items(_Lv_ModiIndex).w(0) <> 1 Then Return
@@ -536,7 +541,7 @@ Partial Public Class UnitProperties : Inherits UserControl
         sender.Visible = False
         If Not IsNumeric(sender.Text) OrElse CInt(sender.Text) <= 0 Then Return
         Dim lv = If(sender Is tbEditStorageAmount, lvStorageItems, lvInventoryItems)
-        Dim Items = If(sender Is tbEditStorageAmount, _StorageIteminfoClasses, _InventoryIteminfoClasses)
+        Dim Items = ItemsOf(lv)
         Items(_Lv_ModiIndex).w(2) = CInt(sender.Text)
         lv.Items(_Lv_ModiIndex).SubItems(1).Text = CStr(Items(_Lv_ModiIndex).w(2))
         MarkChanged()

@@ -73,13 +73,11 @@ Public Class SkillInfo
         Me.SkillUUID = UUID
         Me.GInfo = _GInfo
 
-        If SkillDetail IsNot Nothing Then
-            ' Records with no entries are also accepted here, because InitSkillDataDisplay returns
-            ' early on them.
+        If SkillDetail IsNot Nothing AndAlso SkillDetail.Count > 0 Then
             InitSkillDataDisplay()
         Else
             Me.SkillData = New List(Of Integer)
-            ' With no record to edit, only the three header numbers exist. EnsureModify reads
+            ' With no record to edit, or an empty one, only the three header numbers exist. EnsureModify reads
             ' those positions when it is not creating a book, so they must be present.
             Me.SkillData.AddRange({2, 0, 0})    '初始化为一个伪功法，用于生成新功法
         End If

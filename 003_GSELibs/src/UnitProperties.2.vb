@@ -62,14 +62,16 @@ Partial Public Class UnitProperties : Inherits UserControl
             Case Is < 0, Is >= sender.Items.Count
                 Exit Select
             Case Else
-                Dim brush As New SolidBrush(IIf(flag, Color.Violet, Color.AliceBlue))
-                e.Graphics.FillRectangle(brush, e.Bounds)
-                Dim s As String = sender.Items(e.Index).ToString()
-                Dim font As New Font("宋体", 9, CType(IIf(flag = True, FontStyle.Bold, FontStyle.Regular), FontStyle))
-                Dim stringFormat As New StringFormat() With {.Alignment = StringAlignment.Center}
-                stringFormat.LineAlignment = StringAlignment.Center
-                e.Graphics.DrawRectangle(New Pen(New SolidBrush(IIf(flag, Color.White, Color.FromArgb(-3348993))), 1), rect2)
-                e.Graphics.DrawString(s, font, IIf(flag, New SolidBrush(Color.White), New SolidBrush(Color.DarkViolet)), rect, stringFormat)
+                Using brush As New SolidBrush(IIf(flag, Color.Violet, Color.AliceBlue)), textBrush As New SolidBrush(IIf(flag, Color.White, Color.DarkViolet)),
+                      pen As New Pen(CType(IIf(flag, Color.White, Color.FromArgb(-3348993)), Color), 1),
+                      font As New Font("宋体", 9, CType(IIf(flag = True, FontStyle.Bold, FontStyle.Regular), FontStyle)),
+                      stringFormat As New StringFormat() With {.Alignment = StringAlignment.Center}
+                    e.Graphics.FillRectangle(brush, e.Bounds)
+                    Dim s As String = sender.Items(e.Index).ToString()
+                    stringFormat.LineAlignment = StringAlignment.Center
+                    e.Graphics.DrawRectangle(pen, rect2)
+                    e.Graphics.DrawString(s, font, textBrush, rect, stringFormat)
+                End Using
         End Select
 
         e.DrawFocusRectangle()
@@ -129,7 +131,7 @@ Partial Public Class UnitProperties : Inherits UserControl
         End If
 
         If _Restrict_200.Contains(sender.Name) Then
-            If IsNumeric(sender.Text) And CInt(sender.Text) > 200 Then sender.Text = 200
+            If IsNumeric(sender.Text) AndAlso CDbl(sender.Text) > 200 Then sender.Text = 200
         End If
 
         If _Calc_Age.Contains(sender.Name) Then CalcRealAge()
@@ -137,13 +139,13 @@ Partial Public Class UnitProperties : Inherits UserControl
 
     Private Sub CalcRealAge()
         If IsNumeric(q_y.Text.Trim) Then
-            If CInt(q_y.Text) >= 0 Then
-                tbAge.Text = String.Format("{0}", CInt(q_y.Text) \ 12)
+            If CLng(q_y.Text) >= 0 Then
+                tbAge.Text = String.Format("{0}", CLng(q_y.Text) \ 12)
             End If
         End If
         If IsNumeric(q_u.Text.Trim) Then
-            If CInt(q_u.Text) >= 0 Then
-                tbTotalAge.Text = String.Format("{0}", CInt(q_u.Text) \ 12)
+            If CLng(q_u.Text) >= 0 Then
+                tbTotalAge.Text = String.Format("{0}", CLng(q_u.Text) \ 12)
             End If
         End If
     End Sub
@@ -268,9 +270,9 @@ Partial Public Class UnitProperties : Inherits UserControl
             If RingNo.Trim <> Nothing Then
                 If Iteminfo_Inven.q = RingNo Then RingInvEnlargeSize = GameSaveOperator.GetRingInvenSize(Iteminfo_Inven.w(1))
             End If
-            _TotalInvSize = _BaseInvSize + RingInvEnlargeSize
             lvInventoryItems.Items.Add(Item_Inven)
         Next
+        _TotalInvSize = _BaseInvSize + RingInvEnlargeSize
         UpdateInvSizeNotice()
     End Sub
 

@@ -36,6 +36,11 @@ Public Class SkillInfoTests
         Skill.cbPefectProper.Checked = True
         Assert.Equal({"600", "600"}, {Skill.tbExpProper1.Text, Skill.tbExpProper2.Text})
         Assert.Equal({2, 0, 1, 1, 1001, 3, 500101, 500102, -1, 600, 600}, Skill.GetEditSkillInfo)
+        ' An empty record is edited as a new one with the header 2, 0, 0.
+        Skill.SetSkill(New SysInfo, False, New List(Of Integer))
+        Skill.cbSkillType.SelectedIndex = 2
+        Skill.cbSkillName.SelectedIndex = 0
+        Assert.Equal({2, 0, 0, 3, 3001, 1, -1}, Skill.GetEditSkillInfo)
         Window.Close()
     End Sub
 

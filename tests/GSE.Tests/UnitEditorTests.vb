@@ -77,9 +77,14 @@ Public Class UnitEditorTests
         Assert.False(TypeKey(Ed.tbFirstName, "x"c))
         Assert.Equal(Color.Red, Ed.btnApplyAllModify.ForeColor)
         Ed.q_1.Text = "-5"
+        ' Pasted text that is no number, or no Integer, is let through or capped without a throw.
+        Ed.q_4.Text = "abc"
+        Ed.q_4.Text = "99999999999"
+        Assert.Equal("200", Ed.q_4.Text)
         Ed.q_4.Text = "250"
         Ed.q_k.Text = "200"
         Ed.q_2.Text = "250"
+        Ed.q_y.Text = "99999999999"
         Ed.q_y.Text = "365"
         Assert.Equal({"0", "200", "200", "250", "30"}, {Ed.q_1.Text, Ed.q_4.Text, Ed.q_k.Text, Ed.q_2.Text, Ed.tbAge.Text})
         Assert.True(Ed.Changed)

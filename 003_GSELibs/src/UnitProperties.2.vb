@@ -541,7 +541,7 @@ Partial Public Class UnitProperties : Inherits UserControl
     Private Sub tbEditAmount_ModifyEnd(ByVal sender As TextBox, ByVal e As EventArgs) Handles tbEditInventoryAmount.Leave, tbEditStorageAmount.Leave
         If sender Is tbAddItemAmount OrElse Not sender.Visible Then Return
         sender.Visible = False
-        If Not IsNumeric(sender.Text) OrElse CInt(sender.Text) <= 0 Then Return
+        If Not Integer.TryParse(sender.Text, Nothing) OrElse CInt(sender.Text) <= 0 Then Return
         Dim lv = If(sender Is tbEditStorageAmount, lvStorageItems, lvInventoryItems)
         Dim Items = ItemsOf(lv)
         Items(_Lv_ModiIndex).w(2) = CInt(sender.Text)

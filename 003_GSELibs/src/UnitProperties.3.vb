@@ -375,7 +375,7 @@ Partial Public Class UnitProperties
 
         '必须有物品数量
 
-        If tbAddItemAmount.Text.Trim = vbNullString OrElse CType(tbAddItemAmount.Text, Double) = 0 Then
+        If Not Integer.TryParse(tbAddItemAmount.Text, Nothing) OrElse CType(tbAddItemAmount.Text, Integer) = 0 Then
             MsgBox("输入想要添加的物品的数量。", MsgBoxStyle.Exclamation, "鬼谷八荒存档修改器")
             tbAddItemAmount.Focus()
         Else

@@ -218,6 +218,8 @@ Public Class UnitEditorTests
         Ed.tbAddItemAmount.Text = ""
         Ed.lbItemCata_0.SelectedIndex = 2
         Assert.Equal({"输入想要添加的物品的数量。"}, AnswerDialogs(Sub() Ed.btnAddToInventory.PerformClick()))
+        Ed.tbAddItemAmount.Text = "99999999999"
+        Assert.Equal({"输入想要添加的物品的数量。"}, AnswerDialogs(Sub() Ed.btnAddToInventory.PerformClick()))
         Ed.tbAddItemAmount.Text = "5"
         Ed.btnAddToInventory.PerformClick()
         Assert.Equal("背包(4/42): 双击数量即可修改", Ed.gbInventory.Text)
@@ -233,8 +235,14 @@ Public Class UnitEditorTests
         Ed.lvInventoryItems.Items(3).Selected = True
         Ed.btnRemoveFromInventory.PerformClick()
         Dim Row = Ed.lvInventoryItems.Items(0)
-        GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ed.lvInventoryItems,
+        Dim OpenAmount = Sub() GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ed.lvInventoryItems,
             {New MouseEventArgs(MouseButtons.Left, 2, Row.SubItems(1).Bounds.X + 3, Row.SubItems(1).Bounds.Y + 3, 0)})
+        ' An amount past Integer is no amount and leaves the row as it was.
+        OpenAmount()
+        Ed.tbEditInventoryAmount.Text = "99999999999"
+        Assert.True(TypeKey(Ed.tbEditInventoryAmount, " "c))
+        Assert.Equal("5000", Row.SubItems(1).Text)
+        OpenAmount()
         Assert.True(Ed.tbEditInventoryAmount.Visible)
         Ed.tbEditInventoryAmount.Text = "6000"
         Assert.True(TypeKey(Ed.tbEditInventoryAmount, " "c))

@@ -541,10 +541,11 @@ Partial Public Class UnitProperties : Inherits UserControl
     Private Sub tbEditAmount_ModifyEnd(ByVal sender As TextBox, ByVal e As EventArgs) Handles tbEditInventoryAmount.Leave, tbEditStorageAmount.Leave
         If sender Is tbAddItemAmount OrElse Not sender.Visible Then Return
         sender.Visible = False
-        If Not Integer.TryParse(sender.Text, Nothing) OrElse CInt(sender.Text) <= 0 Then Return
+        Dim Amount As Integer
+        If Not Integer.TryParse(sender.Text, Amount) OrElse Amount <= 0 Then Return
         Dim lv = If(sender Is tbEditStorageAmount, lvStorageItems, lvInventoryItems)
         Dim Items = ItemsOf(lv)
-        Items(_Lv_ModiIndex).w(2) = CInt(sender.Text)
+        Items(_Lv_ModiIndex).w(2) = Amount
         lv.Items(_Lv_ModiIndex).SubItems(1).Text = CStr(Items(_Lv_ModiIndex).w(2))
         MarkChanged()
     End Sub

@@ -11,7 +11,7 @@ Partial Public Class UnitProperties
 
         Dim Rst As Boolean = True
 
-        For Each ctl As TextBox In GetAll(tcMain.TabPages(4), GetType(TextBox))
+        For Each ctl As TextBox In GetAll(tpAppearance, GetType(TextBox))
 
             If ctl.Name.Contains("_") Then
 
@@ -19,7 +19,7 @@ Partial Public Class UnitProperties
 
                 ' A box named "a_b" writes key b under q.a. Only the first two parts of the name
                 ' are used, and the text must parse as an Integer or this throws.
-                Rst = Rst And DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q.{split(0)}", split(1), CType(CType(ctl, TextBox).Text.Trim, Integer))
+                Rst = Rst And DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q.{split(0)}", split(1), CType(ctl.Text.Trim, Integer))
             End If
 
         Next
@@ -79,10 +79,10 @@ Partial Public Class UnitProperties
             '字符串转数字
             Dim LukHere As Integer
 
-            If CStr(CType(gbAddLuck.Controls($"cbAddLuck_{i}"), ComboBox).Text).Contains("-") Then
+            If CType(gbAddLuck.Controls($"cbAddLuck_{i}"), ComboBox).Text.Contains("-") Then
                 ' "123 - Name" yields 123. A non-number before the dash throws instead of showing
                 ' the message.
-                LukHere = CType(CStr(CType(gbAddLuck.Controls($"cbAddLuck_{i}"), ComboBox).Text).Split("-"c)(0).Trim, Integer)
+                LukHere = CType(CType(gbAddLuck.Controls($"cbAddLuck_{i}"), ComboBox).Text.Split("-"c)(0).Trim, Integer)
             Else
                 If Not IsNumeric(CType(gbAddLuck.Controls($"cbAddLuck_{i}"), ComboBox).Text) Then
                     MsgBox("自输入的逆天改命必须是数字或者""数字 - 名字""格式", MsgBoxStyle.Exclamation, "鬼谷八荒存档修改器")
@@ -137,7 +137,7 @@ Partial Public Class UnitProperties
         Dim playerluck = DataOperator.getProperty(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q.qn")
         Dim playerluckKeyIndex As Integer = 0
         Dim RemoveluckID As IList(Of Integer) = New List(Of Integer)
-        For Each itm In CType(playerluck, JArray)
+        For Each itm In playerluck
             Dim addLuck As Integer = CType(itm("q"), Integer)
 
             ' This removes every existing qn entry whose ID has six digits and starts with 7, so
@@ -172,8 +172,8 @@ Partial Public Class UnitProperties
             For Each LuckString As String In lbExtendedAddLucks.Items
                 Dim LukHere As Integer
 
-                If CType(LuckString, String).Contains("-") Then
-                    LukHere = CType(CType(LuckString, String).Split("-"c)(0).Trim, Integer)
+                If LuckString.Contains("-") Then
+                    LukHere = CType(LuckString.Split("-"c)(0).Trim, Integer)
                 Else
                     If Not IsNumeric(LuckString) Then
                         MsgBox("自输入的逆天改命必须是数字或者""数字 - 名字""格式", MsgBoxStyle.Exclamation, "鬼谷八荒存档修改器")
@@ -262,11 +262,11 @@ Partial Public Class UnitProperties
     Private Function ChangeUnitTrails(ByRef J As List(Of JObject)) As Boolean
         ' The combo item order must match the key order of the trail dictionaries, because the
         ' selected index picks the key at that position.
-        Dim bli As Integer = _GBInfo.IDinTrailList.Keys.ToArray(q_f.SelectedIndex)
-        Dim bout As Integer = _GBInfo.IDoutTrailList.Keys.ToArray(q_g.SelectedIndex)
-        Dim cout As Integer = _GBInfo.IDoutTrailList.Keys.ToArray(q_h.SelectedIndex)
+        Dim InTrail As Integer = _GBInfo.IDinTrailList.Keys.ToArray(q_f.SelectedIndex)
+        Dim FirstOutTrail As Integer = _GBInfo.IDoutTrailList.Keys.ToArray(q_g.SelectedIndex)
+        Dim SecondOutTrail As Integer = _GBInfo.IDoutTrailList.Keys.ToArray(q_h.SelectedIndex)
 
-        Return DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", {"f", "g", "h"}, {bli, bout, cout})
+        Return DataOperator.changeKeyValue(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q", {"f", "g", "h"}, {InTrail, FirstOutTrail, SecondOutTrail})
     End Function
 
     Private Function ChangeUnitGender(ByRef J As List(Of JObject)) As Boolean
@@ -287,17 +287,17 @@ Partial Public Class UnitProperties
 
     Private Function ChangeUnitPosition(ByRef J As List(Of JObject)) As Boolean
 
-        Dim sx As String = $"{CType(root_t.Text.Trim, Integer)},{CType(root_y.Text.Trim, Integer)}"
-        Dim sy As String = $"{CType(tbCurrX.Text.Trim, Integer)},{CType(tbCurrY.Text.Trim, Integer)}"
+        Dim NewGrid As String = $"{CType(root_t.Text.Trim, Integer)},{CType(root_y.Text.Trim, Integer)}"
+        Dim OldGrid As String = $"{CType(tbCurrX.Text.Trim, Integer)},{CType(tbCurrY.Text.Trim, Integer)}"
 
         ' The unit leaves its old grid before it joins the new one, so a move onto the grid it is on keeps it there.
-        CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sy}", String)), JObject).Remove(_UnitIdentity)
-        If CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit"), JObject).ContainsKey($"{sx}") Then
-            If Not CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sx}", String)), JObject).ContainsKey($"{_UnitIdentity}") Then
-                CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(CType($"{sx}", String)), JObject).Add(_UnitIdentity, "")
+        CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(OldGrid), JObject).Remove(_UnitIdentity)
+        If CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit"), JObject).ContainsKey(NewGrid) Then
+            If Not CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(NewGrid), JObject).ContainsKey(_UnitIdentity) Then
+                CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit")(NewGrid), JObject).Add(_UnitIdentity, "")
             End If
         Else
-            CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit"), JObject).Add(sx, JObject.Parse("{""" & _UnitIdentity & """:""""}"))
+            CType(J(common.GameSaveOperator.GetDataOrgFilenameIndex("DataMap"))("allGridUnit"), JObject).Add(NewGrid, JObject.Parse("{""" & _UnitIdentity & """:""""}"))
         End If
 
 
@@ -447,15 +447,13 @@ Partial Public Class UnitProperties
     Private Function CheckContain(OptListInfo As Integer, ItemID As Integer) As Integer
 
         '默认添加|优先增加背包中存在的物品
-        Dim innerIndex As Integer
 
 
         Select Case OptListInfo
             Case 0
                 For Each ll In _StorageIteminfoClasses
                     If ll.w(1) = ItemID Then
-                        innerIndex = _StorageIteminfoClasses.IndexOf(ll)
-                        Return innerIndex
+                        Return _StorageIteminfoClasses.IndexOf(ll)
                     End If
                 Next
 
@@ -463,8 +461,7 @@ Partial Public Class UnitProperties
             Case 1
                 For Each ll In _InventoryIteminfoClasses
                     If ll.w(1) = ItemID Then
-                        innerIndex = _InventoryIteminfoClasses.IndexOf(ll)
-                        Return innerIndex
+                        Return _InventoryIteminfoClasses.IndexOf(ll)
                     End If
                 Next
 

@@ -202,8 +202,7 @@ Partial Public Class UnitProperties : Inherits UserControl
     End Sub
 
     Private Sub LoadRelationShipInfo(ByRef J As List(Of JObject))
-        Dim tmp = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.x")
-        _RelationShip = DirectCast(tmp, JObject).ToObject(Of RelationShip)
+        _RelationShip = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.x").ToObject(Of RelationShip)
         _RelationShip.SetGlobalInfo(_GBInfo)
         InitRelationShipInfoTreeview()
     End Sub
@@ -221,7 +220,7 @@ Partial Public Class UnitProperties : Inherits UserControl
     End Sub
 
     Private Sub LoadUnitAppearance(ByRef J As List(Of JObject))
-        For Each ctrl As TextBox In GetAll(tcMain.TabPages(4), GetType(TextBox))
+        For Each ctrl As TextBox In GetAll(tpAppearance, GetType(TextBox))
             If ctrl.Name.Contains("_") Then
                 Dim keyinfo = ctrl.Name.Split("_")
                 ctrl.Text = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q.{keyinfo(0)}", $"{keyinfo(1)}")
@@ -239,7 +238,7 @@ Partial Public Class UnitProperties : Inherits UserControl
             _StorageIteminfo = getStorageItems(J(GameSaveOperator.GetDataOrgFilenameIndex("DataBuildTown")))
             _StorageIteminfoClasses = _StorageIteminfo.ToObject(Of List(Of ItemInfo))
             For Each Iteminfo_Storage As ItemInfo In _StorageIteminfoClasses
-                Dim Item_Storage As New ListViewItem($"{Iteminfo_Storage.w(1).ToString()}")
+                Dim Item_Storage As New ListViewItem(CStr(Iteminfo_Storage.w(1)))
                 If Iteminfo_Storage.w(0) = 1 Then
                     Item_Storage.Text = _GBInfo.IDAllItemInfo(GameSaveOperator.GetItemCata(Iteminfo_Storage.w(1)))(Iteminfo_Storage.w(1))
                     Item_Storage.SubItems.Add($"{Iteminfo_Storage.w(2)}")
@@ -258,7 +257,7 @@ Partial Public Class UnitProperties : Inherits UserControl
         _CurrencyCount = 0
         lvInventoryItems.Items.Clear()
         For Each Iteminfo_Inven As ItemInfo In _InventoryIteminfoClasses
-            Dim Item_Inven As New ListViewItem($"{Iteminfo_Inven.w(1).ToString()}")
+            Dim Item_Inven As New ListViewItem(CStr(Iteminfo_Inven.w(1)))
             If Iteminfo_Inven.w(0) = 1 Then
                 Item_Inven.Text = _GBInfo.IDAllItemInfo(GameSaveOperator.GetItemCata(Iteminfo_Inven.w(1)))(Iteminfo_Inven.w(1))
                 Item_Inven.SubItems.Add($"{Iteminfo_Inven.w(2)}")
@@ -324,7 +323,7 @@ Partial Public Class UnitProperties : Inherits UserControl
     End Sub
 
     Private Sub LoadAddLucks(ByRef J As List(Of JObject))
-        Dim AddLucksInfo As Object = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataWorld")), $"playerLog.upGrade")
+        Dim AddLucksInfo As Object = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataWorld")), "playerLog.upGrade")
         Dim AddLuckCount As Integer = CType(AddLucksInfo, JToken).Children.Count
         Dim ExistAddLuckIDList As New List(Of Integer)
         Dim ExistAddLuckList As New List(Of String)
@@ -334,7 +333,7 @@ Partial Public Class UnitProperties : Inherits UserControl
             Dim SingleAddLuck As JToken = CType(AddLucksInfo, JToken)($"{i}")
             ExistAddLuckList.Add($"{CInt(SingleAddLuck("luck"))} - {IIf(_GBInfo.IDAddLuckList.ContainsKey(CInt(SingleAddLuck("luck"))), _GBInfo.IDAddLuckList(CInt(SingleAddLuck("luck"))), CInt(SingleAddLuck("luck")))}")
             ExistAddLuckIDList.Add(CInt(SingleAddLuck("luck")))
-            PlayerInfo.ExistAddLucks.Add(CInt($"{i}"), CInt(SingleAddLuck("luck")))
+            PlayerInfo.ExistAddLucks.Add(i, CInt(SingleAddLuck("luck")))
         Next
         Dim ExtendedAddLucks As Object = getProperty(J(GameSaveOperator.GetDataOrgFilenameIndex("DataUnit")), $"allUnit.{_UnitIdentity}.q.qn")
         For Each ex As JToken In TryCast(ExtendedAddLucks, JArray)

@@ -52,7 +52,6 @@ Public Class SkillInfo
         InitializeComponent()
     End Sub
 
-    Dim dumptext As String
     '编辑功法面板
     Public Sub SetSkill(_GInfo As SysInfo, Optional CreateBook As Boolean = False, Optional SkillDetail As List(Of Integer) = Nothing, Optional UUID As String = Nothing)
         '修正修改状态信息参数
@@ -100,13 +99,13 @@ Public Class SkillInfo
     Private Sub ClearProperAndExp()
         ' Looks only at direct children of the group box and compares exact types, so subclassed
         ' or nested controls are left alone.
-        For Each jud As Control In gbSkillInfo.Controls
-            If jud.GetType = GetType(ComboBox) Then
-                TryCast(jud, ComboBox).Items.Clear()
+        For Each ctrl As Control In gbSkillInfo.Controls
+            If ctrl.GetType = GetType(ComboBox) Then
+                TryCast(ctrl, ComboBox).Items.Clear()
             End If
 
-            If jud.GetType = GetType(Windows.Forms.TextBox) Then
-                jud.Text = Nothing
+            If ctrl.GetType = GetType(Windows.Forms.TextBox) Then
+                ctrl.Text = Nothing
             End If
         Next
     End Sub
@@ -118,8 +117,7 @@ Public Class SkillInfo
         Me.cbSkillType.Items.AddRange(DataOperator.GetSkillTypeNames)
 
         Me.cbSkillLevel.Items.Clear()
-        Dim souls = DataOperator.GetSkillGradeList
-        Me.cbSkillLevel.Items.AddRange(souls)
+        Me.cbSkillLevel.Items.AddRange(DataOperator.GetSkillGradeList)
     End Sub
 
     '重置功法面板
@@ -194,34 +192,34 @@ Public Class SkillInfo
 
         '以下为更新ver 1.0.2
         '注册所有的功法属性编辑控件，如果修改就刷新
-        For Each jud In Me.GetAll(Me.gbSkillInfo, GetType(ComboBox))
+        For Each cb As ComboBox In Me.GetAll(Me.gbSkillInfo, GetType(ComboBox))
             ' Any combo change outside the three loading phases rebuilds the record right away, so
             ' ModifiedSkillData tracks the panel live.
-            AddHandler CType(jud, ComboBox).SelectedIndexChanged, Sub()
-                                                                      If Not Me._IsInit AndAlso Not Me._IsLoading AndAlso Not Me._ProperLoading Then EnsureModify()
-                                                                  End Sub
+            AddHandler cb.SelectedIndexChanged, Sub()
+                                                    If Not Me._IsInit AndAlso Not Me._IsLoading AndAlso Not Me._ProperLoading Then EnsureModify()
+                                                End Sub
         Next
 
         '注册文本框修改时间，格式化颜色
-        For Each jud In Me.GetAll(Me.gbSkillInfo, GetType(System.Windows.Forms.TextBox))
-            AddHandler CType(jud, System.Windows.Forms.TextBox).TextChanged, Sub()
-                                                                                 ' The text is recolored by insight tier whenever the
-                                                                                 ' text is numeric, even during loading. The record
-                                                                                 ' is rebuilt only outside the loading phases.
-                                                                                 If CType(jud, System.Windows.Forms.TextBox).Text <> String.Empty Then
-                                                                                     If IsNumeric(CType(jud, System.Windows.Forms.TextBox).Text) Then
-                                                                                         CType(jud, System.Windows.Forms.TextBox).ForeColor = GetExpColor(CType(jud, System.Windows.Forms.TextBox).Text)
-                                                                                     End If
-                                                                                 End If
-                                                                                 If Not Me._IsInit AndAlso Not Me._IsLoading AndAlso Not Me._ProperLoading Then
-                                                                                     If CType(jud, System.Windows.Forms.TextBox).Text <> String.Empty Then
-                                                                                         If IsNumeric(CType(jud, System.Windows.Forms.TextBox).Text) Then
-                                                                                             EnsureModify()
-                                                                                         End If
-                                                                                     End If
-                                                                                 End If
+        For Each tb As TextBox In Me.GetAll(Me.gbSkillInfo, GetType(System.Windows.Forms.TextBox))
+            AddHandler tb.TextChanged, Sub()
+                                           ' The text is recolored by insight tier whenever the
+                                           ' text is numeric, even during loading. The record
+                                           ' is rebuilt only outside the loading phases.
+                                           If tb.Text <> String.Empty Then
+                                               If IsNumeric(tb.Text) Then
+                                                   tb.ForeColor = GetExpColor(tb.Text)
+                                               End If
+                                           End If
+                                           If Not Me._IsInit AndAlso Not Me._IsLoading AndAlso Not Me._ProperLoading Then
+                                               If tb.Text <> String.Empty Then
+                                                   If IsNumeric(tb.Text) Then
+                                                       EnsureModify()
+                                                   End If
+                                               End If
+                                           End If
 
-                                                                             End Sub
+                                       End Sub
         Next
 
         Me._IsInit = False
@@ -255,8 +253,8 @@ Public Class SkillInfo
 
     Private Function GetSkillNames(cata As Integer) As String()
         Dim sklist As IList(Of String) = New List(Of String)
-        For Each jud In GInfo.IDSkillCataInfoOBS(cata)
-            sklist.Add(GInfo.IDSkillNameInfo(jud))
+        For Each SkillID In GInfo.IDSkillCataInfo(cata)
+            sklist.Add(GInfo.IDSkillNameInfo(SkillID))
         Next
         Return sklist.ToArray
     End Function
@@ -279,13 +277,13 @@ Public Class SkillInfo
     End Function
 
     Private Function GetSkillID(cata As Integer, idx As Integer) As Integer
-        Return GInfo.IDSkillCataInfoOBS(cata)(idx)
+        Return GInfo.IDSkillCataInfo(cata)(idx)
     End Function
 
     Private Function GetSkillIndex(cata As Integer, skillID As Integer) As Integer
         ' Returns -1 when the ID is not in the category, which leaves the name combo with no
         ' selection.
-        Return GInfo.IDSkillCataInfoOBS(cata).IndexOf(skillID)
+        Return GInfo.IDSkillCataInfo(cata).IndexOf(skillID)
     End Function
 
     Private Sub InitSkillAndProperList(skilltype As Integer, skillname As Integer)
@@ -319,15 +317,15 @@ Public Class SkillInfo
         If Me._IsInit Then Exit Sub
         If Me.cbSkillName.SelectedIndex < 0 Then Exit Sub
         Me._ProperLoading = True
-        For Each jud As Control In gbSkillInfo.Controls
+        For Each ctrl As Control In gbSkillInfo.Controls
             ' All eleven affix combos get the same list, with 【无】 at index 0. Resetting every
             ' selection to 0 drops any affixes chosen for the previous skill.
-            If jud.Name.Contains("cbProper_") Then
-                CType(jud, ComboBox).Items.Clear()
-                CType(jud, ComboBox).Items.Add("【无】")
-                CType(jud, ComboBox).Items.AddRange(GetSkillProperNames(GetSkillID(Me.cbSkillType.SelectedIndex + 1, Me.cbSkillName.SelectedIndex)))
-                CType(jud, ComboBox).SelectedIndex = 0
-                CType(jud, ComboBox).DropDownWidth = DropDownWidth(CType(jud, ComboBox))
+            If ctrl.Name.Contains("cbProper_") Then
+                CType(ctrl, ComboBox).Items.Clear()
+                CType(ctrl, ComboBox).Items.Add("【无】")
+                CType(ctrl, ComboBox).Items.AddRange(GetSkillProperNames(GetSkillID(Me.cbSkillType.SelectedIndex + 1, Me.cbSkillName.SelectedIndex)))
+                CType(ctrl, ComboBox).SelectedIndex = 0
+                CType(ctrl, ComboBox).DropDownWidth = DropDownWidth(CType(ctrl, ComboBox))
             End If
         Next
         Me._ProperLoading = False
@@ -367,7 +365,6 @@ Public Class SkillInfo
         Me.ModifiedSkillData.Add(IIf(Me.cbSkillLevel.SelectedIndex >= 0, Me.cbSkillLevel.SelectedIndex + 1, 1))
 
         '计算有效词条数量
-        Dim sklpropcount As Integer = 0
         Dim ModifiableProper As IList(Of Integer) = New List(Of Integer)
         For x As Integer = 1 To 11
             ' Slots set to 【无】 are skipped, so gaps are compacted. For example, affixes chosen in
@@ -375,7 +372,6 @@ Public Class SkillInfo
             If CType(gbSkillInfo.Controls(String.Format("cbProper_{0}", x)), ComboBox).SelectedIndex = 0 Then
                 'Do Nothing.
             Else
-                sklpropcount += 1
                 ModifiableProper.Add(x)
                 '获取功法Extern ID
                 Me.ModifiedSkillData.Add(GetPropertyIdxID(CType(gbSkillInfo.Controls(String.Format("cbProper_{0}", x)), ComboBox).SelectedIndex))
@@ -422,8 +418,8 @@ Public Class SkillInfo
         ' Unchecking leaves the texts at 600. EnsureModify stops forcing 600 once the box is
         ' clear.
         If Me.cbPefectProper.Checked Then
-            For Each jud In Me.GetAll(Me.gbSkillInfo, GetType(ComboBox))
-                Dim thiscombo As ComboBox = CType(jud, ComboBox)
+            For Each ctrl In Me.GetAll(Me.gbSkillInfo, GetType(ComboBox))
+                Dim thiscombo As ComboBox = CType(ctrl, ComboBox)
                 If thiscombo.Name.Contains("cbProper_") Then
                     If thiscombo.SelectedIndex <> 0 Then
                         '添加参悟匹配的控件

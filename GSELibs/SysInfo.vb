@@ -23,7 +23,7 @@ Public Class SysInfo
     Public ReadOnly Property IDRelationKindList As Dictionary(Of String, String)
     Public ReadOnly Property SkillTypeNames As New List(Of String)
     ''' <summary>Skill type, counted from 1, to the ids of its skills.</summary>
-    Public ReadOnly Property IDSkillCataInfoOBS As New Dictionary(Of Integer, List(Of Integer))
+    Public ReadOnly Property IDSkillCataInfo As New Dictionary(Of Integer, List(Of Integer))
     Public ReadOnly Property IDSkillNameInfo As New Dictionary(Of Integer, String)
     ''' <summary>Skill id to its affixes, affix id to name.</summary>
     Public ReadOnly Property IDSkillProperInfo As New Dictionary(Of Integer, Dictionary(Of Integer, String))
@@ -64,7 +64,7 @@ Public Class SysInfo
                 IDSkillNameInfo.Add(CInt(Skill.Name), Skill.Value("name"))
                 IDSkillProperInfo.Add(CInt(Skill.Name), Skill.Value("affixes").ToObject(Of Dictionary(Of Integer, String)))
             Next
-            IDSkillCataInfoOBS.Add(SkillTypeNames.Count, SkillIDs)
+            IDSkillCataInfo.Add(SkillTypeNames.Count, SkillIDs)
         Next
         If J Is Nothing Then Return
         For Each Unit As JProperty In J(Common.GameSaveOperator.GetDataOrgFilenameIndex("DataUnit"))("allUnit")

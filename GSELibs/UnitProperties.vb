@@ -25,79 +25,39 @@ Partial Public Class UnitProperties
     ''' Player info
     ''' </summary>
     Private PlayerInfo As ModifiedData
-    ''' <summary>
-    ''' Has no initializer, so it holds no list until one is assigned.
-    ''' </summary>
     Private JInfo As List(Of JObject)
 
     Private _StorageIteminfoClasses As List(Of GSE.Libs.Common.ItemInfo)
     Private _InventoryIteminfoClasses As List(Of GSE.Libs.Common.ItemInfo)
 
-    ''' <summary>
-    ''' Declared without New, so it is Nothing until assigned.
-    ''' </summary>
     Private _GBInfo As SysInfo
 
-    ''' <summary>
-    ''' Holds the result of ListView.HitTest. That result carries the item and subitem found at
-    ''' a point, and either can be Nothing when the point falls on empty space.
-    ''' </summary>
     Private _Lv_HitInfo As ListViewHitTestInfo
-    ''' <summary>
-    ''' Defaults to 0, which is also the index of a list's first row, so this value alone cannot
-    ''' show that no row has been chosen yet.
-    ''' </summary>
     Private _Lv_ModiIndex As Integer
 
     Private _RelationShip As RelationShip
 
-    ''' <summary>
-    ''' Because this is a Const, its value of 34 is fixed at compile time and cannot be changed
-    ''' while the program runs.
-    ''' </summary>
     Private Const _BaseInvSize As Integer = 34
 
     'Grade edit related variables.
 
-    ''' <summary>
-    ''' These are plain references. Storing a node here does not detach it from its TreeView,
-    ''' and removing the node from its tree does not clear the field, so the field can keep
-    ''' pointing at a node that is no longer shown.
-    ''' </summary>
     Private _Editing_Relationship_Node As TreeNode
     Private _Effect_Relationship_RootNode As TreeNode
 #End Region
 
 #Region "Events"
-    ''' <summary>
-    ''' In Visual Basic, RaiseEvent does nothing when no handler is attached, so raising this
-    ''' event is harmless when no listener has subscribed.
-    ''' </summary>
     Public Event OnNameChanges As OnNameChangesEventHandler
 #End Region
 
 #Region "Controls"
-    ''' <summary>
-    ''' Follows the Windows Forms designer pattern for non-visual components. It stays Nothing
-    ''' until a container is created and assigned to it.
-    ''' </summary>
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' In Visual Basic, WithEvents lets methods attach to these controls through Handles
-    ''' clauses. Assigning a new control to one of these fields moves those handlers from the
-    ''' old object to the new one.
-    ''' </summary>
     Friend WithEvents tcMain As TabControl
     Friend WithEvents tpProperties As TabPage
     Friend WithEvents tpSkills As TabPage
     Friend WithEvents tpItems As TabPage
     Friend WithEvents tpRelation As TabPage
     Friend WithEvents gbAddLuck As GroupBox
-    ''' <summary>
-    ''' Nine combo boxes numbered 0 to 8 are declared here in descending order. Declaration
-    ''' order has no effect on their layout or their tab order.
-    ''' </summary>
     Friend WithEvents cbAddLuck_8 As ComboBox
     Friend WithEvents Label9 As Label
     Friend WithEvents cbAddLuck_7 As ComboBox
@@ -222,18 +182,11 @@ Partial Public Class UnitProperties
     Friend WithEvents Label38 As Label
     Friend WithEvents q_qd As TextBox
     Friend WithEvents Label37 As Label
-    ''' <summary>
-    ''' These controls are declared alongside gbLucks but are separate instances, so the two
-    ''' list and combo pairs hold their own items.
-    ''' </summary>
     Friend WithEvents gbExtendedAddLucks As GroupBox
     Friend WithEvents btnRemoveSelExtendedAddLuck As Button
     Friend WithEvents btnAddExtendedAddLuck As Button
     Friend WithEvents cbExtendedAddLuck As ComboBox
     Friend WithEvents lbExtendedAddLucks As ListBox
-    ''' <summary>
-    ''' A CheckBox starts unchecked unless its Checked property is set.
-    ''' </summary>
     Friend WithEvents cbEnableExtendedAddLucks As CheckBox
     Friend WithEvents tbTotalAge As TextBox
     Friend WithEvents tbAge As TextBox
@@ -242,10 +195,6 @@ Partial Public Class UnitProperties
     Friend WithEvents root_t As TextBox
     Friend WithEvents Label56 As Label
     Friend WithEvents tpAppearance As TabPage
-    ''' <summary>
-    ''' Three combo boxes numbered 1 to 3; unlike the cbAddLuck and lbItemCata sets, this set
-    ''' starts at 1 rather than 0.
-    ''' </summary>
     Friend WithEvents q_qv_3 As ComboBox
     Friend WithEvents q_qv_2 As ComboBox
     Friend WithEvents q_qv_1 As ComboBox
@@ -265,9 +214,6 @@ Partial Public Class UnitProperties
     Friend WithEvents tbCurrX As TextBox
     Friend WithEvents Label62 As Label
     Friend WithEvents Label63 As Label
-    ''' <summary>
-    ''' A CheckBox that starts unchecked unless its Checked property is set.
-    ''' </summary>
     Friend WithEvents cbTeleport As CheckBox
     Friend WithEvents cbGender As ComboBox
     Friend WithEvents Label67 As Label
@@ -279,10 +225,6 @@ Partial Public Class UnitProperties
     Friend WithEvents Label70 As Label
     Friend WithEvents gbInventory As GroupBox
     Friend WithEvents gbStorage As GroupBox
-    ''' <summary>
-    ''' Two ListViews and four ColumnHeaders are declared here. A ColumnHeader only appears in a
-    ''' ListView once it is added to that view's Columns collection.
-    ''' </summary>
     Friend WithEvents lvStorageItems As ListView
     Friend WithEvents lvInventoryItems As ListView
     Friend WithEvents ColumnHeader1 As ColumnHeader
@@ -292,11 +234,6 @@ Partial Public Class UnitProperties
     Friend WithEvents cbLevels As ComboBox
     Friend WithEvents Label71 As Label
     Friend WithEvents tvRelationship As TreeView
-    ''' <summary>
-    ''' Six tab pages are declared right after tcItemCata, and six list boxes numbered 0 to 5
-    ''' follow further down. A page appears in a TabControl only once it is added to that
-    ''' control's TabPages collection.
-    ''' </summary>
     Friend WithEvents tcItemCata As TabControl
     Friend WithEvents tpPill As TabPage
     Friend WithEvents tpBook As TabPage
@@ -305,10 +242,6 @@ Partial Public Class UnitProperties
     Friend WithEvents tpTrail As TabPage
     Friend WithEvents tpOther As TabPage
     Friend WithEvents btnAddToInventory As Button
-    ''' <summary>
-    ''' Unlike the other combo boxes in this control, this one is declared with its own type
-    ''' rather than the standard ComboBox.
-    ''' </summary>
     Friend WithEvents cbSearchItem As ElriVelComboBox
     Friend WithEvents btnAddToStorage As Button
     Friend WithEvents gbSkillBook As GroupBox
@@ -320,10 +253,6 @@ Partial Public Class UnitProperties
     Friend WithEvents lbItemCata_3 As ListBox
     Friend WithEvents lbItemCata_4 As ListBox
     Friend WithEvents lbItemCata_5 As ListBox
-    ''' <summary>
-    ''' Three amount boxes are declared as TextBox, which holds free text, so any number typed
-    ''' into them arrives as a string.
-    ''' </summary>
     Friend WithEvents tbEditInventoryAmount As TextBox
     Friend WithEvents tbEditStorageAmount As TextBox
     Friend WithEvents tbAddItemAmount As TextBox
@@ -366,11 +295,6 @@ Partial Public Class UnitProperties
     Friend WithEvents Label86 As Label
     Friend WithEvents cbBaseAppearanceGender As ComboBox
     Friend WithEvents Label85 As Label
-    ''' <summary>
-    ''' A ContextMenuStrip shows only once it is assigned to a control's ContextMenuStrip
-    ''' property or opened by code. Its two menu items are split by the separator declared
-    ''' between them.
-    ''' </summary>
     Friend WithEvents cmsEditRelationShip As ContextMenuStrip
     Friend WithEvents tsmiAddRelation As ToolStripMenuItem
     Friend WithEvents tsmiSep1 As ToolStripSeparator

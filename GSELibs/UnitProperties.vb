@@ -39,7 +39,7 @@ Partial Public Class UnitProperties
 
     Private Const _BaseInvSize As Integer = 34
 
-    'Grade edit related variables.
+    'Relation edit related variables.
 
     Private _Editing_Relationship_Node As TreeNode
     Private _Effect_Relationship_RootNode As TreeNode
